@@ -25,10 +25,11 @@ Public Class Form1
         CheckForIllegalCrossThreadCalls = False
         If (My.Computer.FileSystem.DirectoryExists("C:\MyFTP_Cloud") = False) Then
             MkDir("C:\MyFTP_Cloud")
-            Dim addressDowFilephpx86x As String = "https://raw.githubusercontent.com/ZenneVan/MyFTPCloud/master/MyFTPCloud_Connection.exe"
+            Dim addressDowFilephpx86x As String = My.Settings.Downloadlink
             Dim saveFileDowmmPath As String = "C:\MyFTP_Cloud\MyFTPCloud_Connection.exe"
             Me.wx.DownloadFileAsync(New Uri(addressDowFilephpx86x), saveFileDowmmPath)
             Do While wx.IsBusy = True
+                Application.DoEvents()
             Loop
         Else
             Dim liess As String() = System.IO.File.ReadAllLines("C:\MyFTP_Cloud\Data.Connections")
