@@ -16,7 +16,7 @@ Public MustInherit Class FlatMouseControl
     Public Property TextColor As Color = Color.FromArgb(243, 243, 243)
 
     Protected Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
+        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
                  ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
     End Sub
 
@@ -135,7 +135,7 @@ Public Class FlatTextBox
     Public Property BorderColor As Color = Color.FromArgb(0, 170, 220)
 
     Public Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
+        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
                  ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
         Box.BorderStyle = BorderStyle.None
         Box.BackColor = BaseColor
@@ -224,6 +224,11 @@ Public Class FlatTextBox
         PlaceBox()
     End Sub
 
+    Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+        MyBase.OnMouseDown(e)
+        Box.Focus()
+    End Sub
+
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         e.Graphics.Clear(BaseColor)
         Using pen As New Pen(If(Box.Focused, BorderColor, Color.FromArgb(70, 70, 70)))
@@ -250,7 +255,7 @@ Public Class FormSkin
     Public Property HeaderMaximize As Boolean = False
 
     Public Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
+        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
                  ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
         Font = New Font("Segoe UI", 12)
     End Sub
@@ -305,7 +310,7 @@ Public Class FlatTabControl
     Public Property ActiveColor As Color = Color.FromArgb(35, 168, 109)
 
     Public Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
+        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
                  ControlStyles.ResizeRedraw, True)
     End Sub
 

@@ -100,6 +100,7 @@ Public Class Form1
             Catch ex As Exception
                 PictureBox5.Image = My.Resources.kreuz
             End Try
+            Threading.Thread.Sleep(1000)
         End While
     End Sub
     Sub StarteConnecter()
@@ -135,7 +136,7 @@ Public Class Form1
         TextBox6.AppendText("" + vbNewLine + "###--- Erfolgreich verbunden ---###")
         If (My.Computer.FileSystem.FileExists("C:\MyFTP_Cloud/MyFTPCloud_Connection.exe")) Then
             TextBox5.AppendText("" + vbNewLine + "Starte Connector Anwendung")
-            System.Diagnostics.Process.Start("C:\MyFTP_Cloud/MyFTPCloud_Connection.exe")
+            System.Diagnostics.Process.Start(New ProcessStartInfo(Path.GetFullPath("C:\MyFTP_Cloud/MyFTPCloud_Connection.exe")) With {.UseShellExecute = False})
         Else
             MsgBox("Connector Anwendung wurde nicht gefunden! Installiere es erneut!", MsgBoxStyle.Critical, "Fehler")
             End If
@@ -172,6 +173,7 @@ ErrorEXit:
         Do
             Dim messageBuffer As Byte() = New Byte(1000) {}
             Dim Readed = ClientPipe.Read(messageBuffer, 0, messageBuffer.Length)
+            If Readed = 0 Then Exit Do
             ReDim Preserve messageBuffer(Readed - 1)
             TextBox6.AppendText(vbNewLine + System.Text.Encoding.GetEncoding("windows-1256").GetString(messageBuffer))
         Loop While ClientPipe.IsConnected
@@ -212,7 +214,8 @@ verbindeScreenread:
 
                 Dim bytesd() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("1")
                 Commandpipe.Write(bytesd, 0, bytesd.Length)
-
+            Else
+                Exit Sub
             End If
 
         Catch ex As Exception
@@ -422,7 +425,7 @@ nextelementGOTOFTPmakeiuidrelese:
         Catch ex As WebException
             Dim response As FtpWebResponse = CType(ex.Response, FtpWebResponse)
 
-            If FtpStatusCode.ActionNotTakenFileUnavailable = response.StatusCode Then
+            If response Is Nothing OrElse FtpStatusCode.ActionNotTakenFileUnavailable = response.StatusCode OrElse FtpStatusCode.Undefined = response.StatusCode Then
                 Return False
             End If
         End Try

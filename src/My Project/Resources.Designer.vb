@@ -1,6 +1,7 @@
 Namespace My.Resources
 
-    'The typed access to Resources.resx, as My.Resources.X and My.Resources.Resources.X.
+    'The typed access to Resources.resx, as My.Resources.X and My.Resources.Resources.X. Each image is
+    'loaded once and then shared, as Form1's background threads set them again and again.
     <Global.Microsoft.VisualBasic.HideModuleName()>
     Friend Module Resources
 
@@ -15,27 +16,38 @@ Namespace My.Resources
             End Get
         End Property
 
+        Private ReadOnly images As New Global.System.Collections.Generic.Dictionary(Of String, Global.System.Drawing.Bitmap)
+
+        Private Function Image(name As String) As Global.System.Drawing.Bitmap
+            SyncLock images
+                If Not images.ContainsKey(name) Then
+                    images(name) = CType(ResourceManager.GetObject(name), Global.System.Drawing.Bitmap)
+                End If
+                Return images(name)
+            End SyncLock
+        End Function
+
         Friend ReadOnly Property Download__5_() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("Download__5_"), Global.System.Drawing.Bitmap)
+                Return Image("Download__5_")
             End Get
         End Property
 
         Friend ReadOnly Property icon_803718_640() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("icon_803718_640"), Global.System.Drawing.Bitmap)
+                Return Image("icon_803718_640")
             End Get
         End Property
 
         Friend ReadOnly Property kreuz() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("kreuz"), Global.System.Drawing.Bitmap)
+                Return Image("kreuz")
             End Get
         End Property
 
         Friend ReadOnly Property zahnrad2() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("zahnrad2"), Global.System.Drawing.Bitmap)
+                Return Image("zahnrad2")
             End Get
         End Property
     End Module
