@@ -1,4 +1,4 @@
-' J3 save connection data and J4 start connection, against the FTP server; no connector is joined.
+' J3 save connection data and J4 start connection without data, against the FTP server.
 Public Class ConnectionDataTests
     Private ReadOnly Form As Form1
 
@@ -38,18 +38,5 @@ Public Class ConnectionDataTests
         Assert.StartsWith("Du musst erst deine Verbindungsdaten angeben!", AnswerMessageBox(Sub() Click(Form.Button2)))
         Assert.Equal(0, Form.FlatTabControl1.SelectedIndex)
         Close(Form)
-    End Sub
-
-    <Fact>
-    Public Sub StartingAppendsTheConnectingEntryAndStartsTheConnector()
-        File.WriteAllText(Path.Combine(FtpFolder, "Logs.Connection"), "earlier")
-        Fill(FtpLink, "user", "pass", "/home/pfad")
-        AnswerMessageBox(Sub() Click(Form.Button3))
-        Click(Form.Button2)
-        Assert.Equal(1, Form.FlatTabControl1.SelectedIndex)
-        Assert.True(WaitFor(Function() Form.TextBox6.Text.Contains("###--- Erfolgreich verbunden ---###")))
-        Assert.Matches("^earlier ###\* Connecting \d{4}-\d\d-\d\d \d\d:\d\d:\d\d\.\d{3} Ip \S+$",
-                       File.ReadAllText(Path.Combine(FtpFolder, "Logs.Connection")))
-        Assert.True(WaitFor(Function() Form.TextBox5.Text.Contains("Starte Connector Anwendung")))
     End Sub
 End Class

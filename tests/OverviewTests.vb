@@ -26,6 +26,8 @@ Public Class OverviewTests
         Assert.Equal("user", Form.Label18.Text)
         Assert.Same(Global.MyFTPCloud.My.Resources.icon_803718_640, Form.PictureBox4.Image)
         Assert.Contains("Connector bereit", Form.TextBox6.Text)
+        Assert.Matches("###\* Connecting \d{4}-\d\d-\d\d \d\d:\d\d:\d\d\.\d{3} Ip \S+",
+                       File.ReadAllText(Path.Combine(FtpFolder, "Logs.Connection")))
     End Sub
 End Class
 
