@@ -18,6 +18,7 @@ Public MustInherit Class FlatMouseControl
     Protected Sub New()
         SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
                  ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+        Cursor = Cursors.Hand
     End Sub
 
     Private Sub SetState(value As MouseState)
@@ -67,7 +68,6 @@ Public Class FlatButton
     Public Sub New()
         Size = New Size(106, 32)
         Font = New Font("Segoe UI", 12)
-        Cursor = Cursors.Hand
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -94,7 +94,6 @@ Public Class FlatClose
 
     Public Sub New()
         Size = New Size(18, 18)
-        Cursor = Cursors.Hand
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -112,7 +111,6 @@ Public Class FlatMini
 
     Public Sub New()
         Size = New Size(18, 18)
-        Cursor = Cursors.Hand
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
