@@ -40,3 +40,16 @@ Public Class ConnectionDataTests
         Close(Form)
     End Sub
 End Class
+
+' J4 with saved data but no connector in the folder.
+Public Class StartConnectionFailureTests
+
+    <Fact>
+    Public Sub StartingWithoutTheConnectorSaysItIsMissing()
+        SaveData(FtpLink, withConnector:=False)
+        Dim form As Form1 = Open()
+        Assert.StartsWith("Connector Anwendung wurde nicht gefunden!", AnswerMessageBox(Sub() Click(form.Button2)))
+        Assert.Contains("###--- Erfolgreich verbunden ---###", form.TextBox5.Text)
+        Close(form)
+    End Sub
+End Class

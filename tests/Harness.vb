@@ -29,11 +29,11 @@ Friend Module Harness
         Return form
     End Function
 
-    ''' <summary>Saved connection data, as "Daten Speichern" leaves it, and the connector in the folder.</summary>
-    Friend Sub SaveData(link As String)
+    ''' <summary>Saved connection data, as "Daten Speichern" leaves it, and, unless told not to, the connector in the folder.</summary>
+    Friend Sub SaveData(link As String, Optional withConnector As Boolean = True)
         Directory.CreateDirectory(Folder)
         File.WriteAllLines(Folder & "\Data.Connections", {"pfad", "user", "pass", link})
-        File.Copy(Connector, Folder & "\MyFTPCloud_Connection.exe", True)
+        If withConnector Then File.Copy(Connector, Folder & "\MyFTPCloud_Connection.exe", True)
         For Each name As String In Directory.GetFiles(FtpFolder)
             File.Delete(name)
         Next
