@@ -107,8 +107,8 @@ Public Class Form1
         Dim Versuche As Integer = 0
         For lo As Integer = 0 To 100
             Try
-                TextBox5.AppendText("" + vbNewLine + "Überprüfe Verbindung! Versuch  " & Versuche & "")
-                TextBox6.AppendText("" + vbNewLine + "Überprüfe Verbindung! Versuch  " & Versuche & "")
+                Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "Überprüfe Verbindung! Versuch  " & Versuche & "")))
+                Invoke(New Action(Sub() TextBox6.AppendText("" + vbNewLine + "Überprüfe Verbindung! Versuch  " & Versuche & "")))
                 Dim FTPPfadserver = My.Settings.FTPlink + "Logs.Connection"
 
                 Dim Ftpclient As New WebClient
@@ -123,7 +123,7 @@ Public Class Form1
                 Versuche = 0
                 Exit For
             Catch ex As Exception
-                TextBox5.AppendText("" + vbNewLine + "Fehler beim Verbinden! " + ex.Message)
+                Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "Fehler beim Verbinden! " + ex.Message)))
                 Versuche += 1
             End Try
 
@@ -132,10 +132,10 @@ Public Class Form1
             MsgBox("Fehler beim Verbinden zum Server! Kann Client nicht einloggen! Überprüfe deine eingaben", MsgBoxStyle.Critical, "Fehler")
             Exit Sub
         End If
-        TextBox5.AppendText("" + vbNewLine + "###--- Erfolgreich verbunden ---###")
-        TextBox6.AppendText("" + vbNewLine + "###--- Erfolgreich verbunden ---###")
+        Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "###--- Erfolgreich verbunden ---###")))
+        Invoke(New Action(Sub() TextBox6.AppendText("" + vbNewLine + "###--- Erfolgreich verbunden ---###")))
         If (My.Computer.FileSystem.FileExists("C:\MyFTP_Cloud/MyFTPCloud_Connection.exe")) Then
-            TextBox5.AppendText("" + vbNewLine + "Starte Connector Anwendung")
+            Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "Starte Connector Anwendung")))
             System.Diagnostics.Process.Start(New ProcessStartInfo(Path.GetFullPath("C:\MyFTP_Cloud/MyFTPCloud_Connection.exe")) With {.UseShellExecute = False})
         Else
             MsgBox("Connector Anwendung wurde nicht gefunden! Installiere es erneut!", MsgBoxStyle.Critical, "Fehler")
@@ -146,8 +146,8 @@ Public Class Form1
     Sub makeonline()
         Try
             Commandpipe.WaitForConnection()
-            TextBox5.AppendText("" + vbNewLine + "CommandPipe erfolgreich gestartet ")
-            TextBox6.AppendText("" + vbNewLine + "CommandPipe erfolgreich gestartet ")
+            Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "CommandPipe erfolgreich gestartet ")))
+            Invoke(New Action(Sub() TextBox6.AppendText("" + vbNewLine + "CommandPipe erfolgreich gestartet ")))
             PictureBox5.Image = My.Resources.icon_803718_640
 
         Catch ex As Exception
@@ -165,8 +165,8 @@ ErrorEXit:
 
         ClientPipe = New NamedPipeClientStream("Boo")
         ClientPipe.Connect()
-        TextBox5.AppendText("" + vbNewLine + "ConnectorPipe erfolgreich gestartet ")
-        TextBox6.AppendText("" + vbNewLine + "ConnectorPipe erfolgreich gestartet ")
+        Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "ConnectorPipe erfolgreich gestartet ")))
+        Invoke(New Action(Sub() TextBox6.AppendText("" + vbNewLine + "ConnectorPipe erfolgreich gestartet ")))
         PictureBox4.Image = My.Resources.icon_803718_640
         Dim bb As New Action(AddressOf makeonline)
         bb.BeginInvoke(AddressOf bb.EndInvoke, Nothing)
@@ -175,10 +175,10 @@ ErrorEXit:
             Dim Readed = ClientPipe.Read(messageBuffer, 0, messageBuffer.Length)
             If Readed = 0 Then Exit Do
             ReDim Preserve messageBuffer(Readed - 1)
-            TextBox6.AppendText(vbNewLine + System.Text.Encoding.GetEncoding("windows-1256").GetString(messageBuffer))
+            Invoke(New Action(Sub() TextBox6.AppendText(vbNewLine + System.Text.Encoding.GetEncoding("windows-1256").GetString(messageBuffer))))
         Loop While ClientPipe.IsConnected
 
-        TextBox6.AppendText("Error! Keine Pipe verbindung zu Connector!")
+        Invoke(New Action(Sub() TextBox6.AppendText("Error! Keine Pipe verbindung zu Connector!")))
         ClientPipe.Close()
         MakeOffline()
 

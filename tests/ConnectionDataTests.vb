@@ -41,7 +41,7 @@ Public Class ConnectionDataTests
     End Sub
 End Class
 
-' J4 with saved data but no connector in the folder.
+' J4 with saved data: no connector in the folder, and the server down.
 Public Class StartConnectionFailureTests
 
     <Fact>
@@ -50,6 +50,16 @@ Public Class StartConnectionFailureTests
         Dim form As Form1 = Open()
         Assert.StartsWith("Connector Anwendung wurde nicht gefunden!", AnswerMessageBox(Sub() Click(form.Button2)))
         Assert.Contains("###--- Erfolgreich verbunden ---###", form.TextBox5.Text)
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub StartingWithTheServerDownFailsAfterTheTries()
+        SaveData("ftp://127.0.0.1:9/")
+        Dim form As Form1 = Open()
+        Assert.StartsWith("Fehler beim Verbinden zum Server!", AnswerMessageBox(Sub() Click(form.Button2)))
+        Assert.Contains("Versuch  100", form.TextBox5.Text)
+        Assert.DoesNotContain("Starte Connector Anwendung", form.TextBox5.Text)
         Close(form)
     End Sub
 End Class
