@@ -15,12 +15,6 @@ Friend Module Harness
         Environment.CurrentDirectory = Environment.GetEnvironmentVariable("MYFTP_WORK")
     End Sub
 
-    Friend ReadOnly Property Settings As Global.MyFTPCloud.My.MySettings
-        Get
-            Return Global.MyFTPCloud.My.MySettings.Default
-        End Get
-    End Property
-
     Friend Function Open() As Form1
         Settings("Downloadlink") = Environment.GetEnvironmentVariable("MYFTP_DOWNLOAD")
         Dim form As New Form1()
