@@ -48,7 +48,12 @@ Friend Module Harness
     End Function
 
     Friend Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+        Raise(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Calls the control's protected On... method with e, as the window system does.</summary>
+    Friend Sub Raise(control As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
     End Sub
 
     ''' <summary>Runs the action, waits for the message box it leads to and closes it; returns its text.</summary>

@@ -30,10 +30,9 @@ Public Class StartTests
     Public Sub DraggingTheHeaderMovesTheWindowAndTheBodyDoesNot()
         Dim form As Form1 = Open()
         Dim start As Point = form.Location
-        Dim skin As New SkinMouse(form.FormSkin1)
-        skin.Drag(New Point(200, 20), New Point(230, 45))
+        Drag(form.FormSkin1, New Point(200, 20), New Point(230, 45))
         Assert.Equal(New Point(start.X + 30, start.Y + 25), form.Location)
-        skin.Drag(New Point(200, 300), New Point(260, 340))
+        Drag(form.FormSkin1, New Point(200, 300), New Point(260, 340))
         Assert.Equal(New Point(start.X + 30, start.Y + 25), form.Location)
         Close(form)
     End Sub
@@ -47,22 +46,9 @@ Public Class StartTests
     End Sub
 
     ''' <summary>Presses, moves and releases the left button on the skin, as a drag does.</summary>
-    Private Class SkinMouse
-        Private ReadOnly Skin As Control
-
-        Sub New(skin As Control)
-            Me.Skin = skin
-        End Sub
-
-        Sub Drag(from As Point, [to] As Point)
-            Raise("OnMouseDown", from)
-            Raise("OnMouseMove", [to])
-            Raise("OnMouseUp", [to])
-        End Sub
-
-        Private Sub Raise(name As String, at As Point)
-            Skin.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(Skin, {New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0)})
-        End Sub
-    End Class
+    Private Shared Sub Drag(skin As Control, from As Point, [to] As Point)
+        Raise(skin, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, from.X, from.Y, 0))
+        Raise(skin, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 1, [to].X, [to].Y, 0))
+        Raise(skin, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, [to].X, [to].Y, 0))
+    End Sub
 End Class
