@@ -16,7 +16,7 @@ trap 'kill $(jobs -p) 2>/dev/null; rm -rf "$WORK"' EXIT
 /usr/bin/python3 "$ROOT/stubs/ftp_server.py" 2131 "$WORK/ftp" user pass >/dev/null 2>&1 &
 /usr/bin/python3 -m http.server --bind 127.0.0.1 --directory "$WORK/www" 8431 >/dev/null 2>&1 &
 if [ -z "$DISPLAY" ]; then
-    Xvfb :43 -screen 0 1600x900x24 >/dev/null 2>&1 &
+    Xvfb :43 -noreset -screen 0 1600x900x24 >/dev/null 2>&1 &
     export DISPLAY=:43
 fi
 sleep 2
