@@ -5,7 +5,7 @@ Imports System.Security.Permissions
 Public Class Form1
     Private WithEvents wx As New WebClient
     Public Ordnerdatein As Integer = 0
-    Dim Speicherplatz As Integer = 0
+    Dim Speicherplatz As Long = 0
     Public Commandpipe = New NamedPipeServerStream("Shutdown") 'Server Steam Undertigt 
     Dim Ip = System.Net.Dns.GetHostByName(System.Net.Dns.GetHostName()).AddressList(0).ToString()
     Public ClientPipe As NamedPipeClientStream
@@ -31,7 +31,7 @@ Public Class Form1
             Do While wx.IsBusy = True
                 Application.DoEvents()
             Loop
-        Else
+        ElseIf (My.Computer.FileSystem.FileExists("C:\MyFTP_Cloud/Data.Connections")) Then
             Dim liess As String() = System.IO.File.ReadAllLines("C:\MyFTP_Cloud\Data.Connections")
             My.Settings.Pfad = liess(0)
             My.Settings.benutzer = liess(1)
@@ -192,7 +192,7 @@ ErrorEXit:
         Label7.Text = ("Nicht Verbunden")
         Button2.BackColor = (Color.ForestGreen)
         TextBox5.Visible = (False)
-        Do While Label22.Text <> "-----" And Label18.Text <> "-----" And Label17.Text <> "-----" And Label19.Text <> "-----"
+        Do While Label22.Text <> "-----" Or Label18.Text <> "-----" Or Label17.Text <> "-----" Or Label19.Text <> "-----"
             Label22.Text = "-----"
             Label18.Text = "-----"
             Label17.Text = "-----"
@@ -281,6 +281,7 @@ nextelementGOTOFTPmakeiuidrelese:
 
 
                 End While
+                Label22.Text = Ordnerdatein
                 Label19.Text = (Math.Round(Speicherplatz / 1048576, 2).ToString() + " MB")
                 Speicherplatz = 0
                 Label17.Text = (My.Settings.FTPlink)
@@ -421,11 +422,12 @@ nextelementGOTOFTPmakeiuidrelese:
         Try
             Dim response As FtpWebResponse = CType(request.GetResponse,  _
                 FtpWebResponse)
+            response.Close()
 
         Catch ex As WebException
             Dim response As FtpWebResponse = CType(ex.Response, FtpWebResponse)
 
-            If response Is Nothing OrElse FtpStatusCode.ActionNotTakenFileUnavailable = response.StatusCode OrElse FtpStatusCode.Undefined = response.StatusCode Then
+            If response Is Nothing OrElse FtpStatusCode.ActionNotTakenFileUnavailable = response.StatusCode OrElse FtpStatusCode.Undefined = response.StatusCode OrElse FtpStatusCode.NotLoggedIn = response.StatusCode Then
                 Return False
             End If
         End Try

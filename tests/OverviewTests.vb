@@ -28,6 +28,10 @@ Public Class OverviewTests
         Assert.Contains("Connector bereit", Form.TextBox6.Text)
         Assert.Matches("###\* Connecting \d{4}-\d\d-\d\d \d\d:\d\d:\d\d\.\d{3} Ip \S+",
                        File.ReadAllText(Path.Combine(FtpFolder, "Logs.Connection")))
+        Using big As New FileStream(Path.Combine(FtpFolder, "c.bin"), FileMode.Create)
+            big.SetLength(3L << 30)
+        End Using
+        Assert.True(WaitFor(Function() Form.Label19.Text = 3073.5.ToString() & " MB"), Form.Label19.Text)
     End Sub
 End Class
 

@@ -1,4 +1,4 @@
-' J1 start and J2 first start: Form1 in a working folder without C:\MyFTP_Cloud.
+' J1 start and J2 first start: Form1 in a working folder without C:\MyFTP_Cloud, or with it but no saved data.
 Public Class StartTests
 
 
@@ -7,6 +7,15 @@ Public Class StartTests
         Dim form As Form1 = Open()
         Assert.True(Directory.Exists(Folder))
         Assert.Equal(File.ReadAllBytes(Connector), File.ReadAllBytes(Folder & "\MyFTPCloud_Connection.exe"))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub StartWithTheFolderButNoSavedDataOpensTheWindow()
+        Directory.CreateDirectory(Folder)
+        Dim form As Form1 = Open()
+        Assert.True(form.Visible)
+        Assert.Equal("Verbindung Starten", form.Button2.Text)
         Close(form)
     End Sub
 
