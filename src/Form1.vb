@@ -3,7 +3,7 @@ Imports System.IO.Pipes
 Imports System.Net
 Imports System.Security.Permissions
 Public Class Form1
-    Private WithEvents wx As New WebClient
+    Private WithEvents downloadClient As New WebClient
     Public Ordnerdatein As Integer = 0
     Dim Speicherplatz As Long = 0
     Public Commandpipe = New NamedPipeServerStream("Shutdown") 'Server Steam Undertigt 
@@ -25,26 +25,26 @@ Public Class Form1
         CheckForIllegalCrossThreadCalls = False
         If (My.Computer.FileSystem.DirectoryExists("C:\MyFTP_Cloud") = False) Then
             MkDir("C:\MyFTP_Cloud")
-            Dim addressDowFilephpx86x As String = My.Settings.Downloadlink
-            Dim saveFileDowmmPath As String = "C:\MyFTP_Cloud\MyFTPCloud_Connection.exe"
-            Me.wx.DownloadFileAsync(New Uri(addressDowFilephpx86x), saveFileDowmmPath)
-            Do While wx.IsBusy = True
+            Dim downloadAddress As String = My.Settings.Downloadlink
+            Dim saveFilePath As String = "C:\MyFTP_Cloud\MyFTPCloud_Connection.exe"
+            Me.downloadClient.DownloadFileAsync(New Uri(downloadAddress), saveFilePath)
+            Do While downloadClient.IsBusy = True
                 Application.DoEvents()
             Loop
         ElseIf (My.Computer.FileSystem.FileExists("C:\MyFTP_Cloud/Data.Connections")) Then
-            Dim liess As String() = System.IO.File.ReadAllLines("C:\MyFTP_Cloud\Data.Connections")
-            My.Settings.Pfad = liess(0)
-            My.Settings.benutzer = liess(1)
-            My.Settings.Passwort = liess(2)
-            My.Settings.FTPlink = liess(3)
-            Dim FF As New Action(AddressOf Verbinde)
-            FF.BeginInvoke(AddressOf FF.EndInvoke, Nothing)
+            Dim liest As String() = System.IO.File.ReadAllLines("C:\MyFTP_Cloud\Data.Connections")
+            My.Settings.Pfad = liest(0)
+            My.Settings.benutzer = liest(1)
+            My.Settings.Passwort = liest(2)
+            My.Settings.FTPlink = liest(3)
+            Dim verbindeAction As New Action(AddressOf Verbinde)
+            verbindeAction.BeginInvoke(AddressOf verbindeAction.EndInvoke, Nothing)
             Dim bg As New Action(AddressOf Backgroundcheck)
             bg.BeginInvoke(AddressOf bg.EndInvoke, Nothing)
             Try
                 If (ClientPipe.IsConnected) Then
-                    Dim hj As New Action(AddressOf verbindescreen)
-                    hj.BeginInvoke(AddressOf hj.EndInvoke, Nothing)
+                    Dim screenAction As New Action(AddressOf verbindescreen)
+                    screenAction.BeginInvoke(AddressOf screenAction.EndInvoke, Nothing)
                 Else
 
                     MakeOffline()
@@ -62,21 +62,21 @@ Public Class Form1
             Try
 
 
-                Dim FTPPfadserver1 = My.Settings.FTPlink + "Logs.Connection"
-                If (CheckIfFtpFileExists(FTPPfadserver1)) Then
+                Dim FTPPfadserver = My.Settings.FTPlink + "Logs.Connection"
+                If (CheckIfFtpFileExists(FTPPfadserver)) Then
 
                     PictureBox1.Image = My.Resources.icon_803718_640
                 Else
 
                     Try
-                        Dim Ftpclients1 As New WebClient
-                        Ftpclients1.Credentials = (New NetworkCredential(My.Settings.benutzer, My.Settings.Passwort))
-                        Dim texttowrite1 As String = ""
-                        If (CheckIfFtpFileExists(FTPPfadserver1)) Then
-                            texttowrite1 = Ftpclients1.DownloadString(FTPPfadserver1)
+                        Dim Ftpclient As New WebClient
+                        Ftpclient.Credentials = (New NetworkCredential(My.Settings.benutzer, My.Settings.Passwort))
+                        Dim texttowrite As String = ""
+                        If (CheckIfFtpFileExists(FTPPfadserver)) Then
+                            texttowrite = Ftpclient.DownloadString(FTPPfadserver)
                         End If
 
-                        Ftpclients1.UploadString(FTPPfadserver1, (texttowrite1 + " ###* Hintergrundconnectionchack " + Now.ToString("yyyy-MM-dd HH:mm:ss.fff") + " Ip " + Ip))
+                        Ftpclient.UploadString(FTPPfadserver, (texttowrite + " ###* Hintergrundconnectionchack " + Now.ToString("yyyy-MM-dd HH:mm:ss.fff") + " Ip " + Ip))
                         PictureBox1.Image = My.Resources.icon_803718_640
                     Catch ex As Exception
                         PictureBox1.Image = My.Resources.kreuz
@@ -91,8 +91,8 @@ Public Class Form1
                 If (Commandpipe.IsConnected) Then
 
 
-                    Dim bytesd() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("1")
-                    Commandpipe.Write(bytesd, 0, bytesd.Length)
+                    Dim bytes() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("1")
+                    Commandpipe.Write(bytes, 0, bytes.Length)
                     PictureBox5.Image = My.Resources.icon_803718_640
                 End If
 
@@ -168,8 +168,8 @@ ErrorEXit:
         Invoke(New Action(Sub() TextBox5.AppendText("" + vbNewLine + "ConnectorPipe erfolgreich gestartet ")))
         Invoke(New Action(Sub() TextBox6.AppendText("" + vbNewLine + "ConnectorPipe erfolgreich gestartet ")))
         PictureBox4.Image = My.Resources.icon_803718_640
-        Dim bb As New Action(AddressOf makeonline)
-        bb.BeginInvoke(AddressOf bb.EndInvoke, Nothing)
+        Dim onlineAction As New Action(AddressOf makeonline)
+        onlineAction.BeginInvoke(AddressOf onlineAction.EndInvoke, Nothing)
         Do
             Dim messageBuffer As Byte() = New Byte(1000) {}
             Dim Readed = ClientPipe.Read(messageBuffer, 0, messageBuffer.Length)
@@ -212,8 +212,8 @@ verbindeScreenread:
 
             If Commandpipe.IsConnected Then
 
-                Dim bytesd() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("1")
-                Commandpipe.Write(bytesd, 0, bytesd.Length)
+                Dim bytes() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("1")
+                Commandpipe.Write(bytes, 0, bytes.Length)
             Else
                 Exit Sub
             End If
@@ -231,22 +231,22 @@ verbindeScreenread:
         Try
 
 
-            Dim checkrequestr As FtpWebRequest = WebRequest.Create(My.Settings.FTPlink)
-            checkrequestr.Method = WebRequestMethods.Ftp.ListDirectory
-            checkrequestr.Credentials = New NetworkCredential(My.Settings.benutzer, My.Settings.Passwort)
-            Dim checkresponsed As FtpWebResponse = checkrequestr.GetResponse
+            Dim listRequest As FtpWebRequest = WebRequest.Create(My.Settings.FTPlink)
+            listRequest.Method = WebRequestMethods.Ftp.ListDirectory
+            listRequest.Credentials = New NetworkCredential(My.Settings.benutzer, My.Settings.Passwort)
+            Dim listResponse As FtpWebResponse = listRequest.GetResponse
 
-            Using readerr As New StreamReader(checkresponsed.GetResponseStream)
-                While Not readerr.EndOfStream()
+            Using reader As New StreamReader(listResponse.GetResponseStream)
+                While Not reader.EndOfStream()
 
                     ' Read the contents of the directory
-                    Dim directoryContentsr As String
+                    Dim directoryEntry As String
 
-                    directoryContentsr = readerr.ReadLine()
+                    directoryEntry = reader.ReadLine()
 
 
-                    If (directoryContentsr = "." Or directoryContentsr = ".." Or directoryContentsr = "Logs.Connection") Then
-                        GoTo nextelementGOTOFTPmakeiuidrelese
+                    If (directoryEntry = "." Or directoryEntry = ".." Or directoryEntry = "Logs.Connection") Then
+                        GoTo nextEntry
                     End If
                     Try
                         Ordnerdatein += 1
@@ -265,7 +265,7 @@ verbindeScreenread:
 
 
 
-                    Dim request As FtpWebRequest = WebRequest.Create(New Uri(My.Settings.FTPlink + directoryContentsr))
+                    Dim request As FtpWebRequest = WebRequest.Create(New Uri(My.Settings.FTPlink + directoryEntry))
                     request.Credentials = New NetworkCredential(My.Settings.benutzer, My.Settings.Passwort)
                     request.Method = WebRequestMethods.Ftp.GetFileSize
                     request.UseBinary = True
@@ -277,7 +277,7 @@ verbindeScreenread:
                     Response.Close()
 
 
-nextelementGOTOFTPmakeiuidrelese:
+nextEntry:
 
 
                 End While
@@ -364,8 +364,8 @@ nextelementGOTOFTPmakeiuidrelese:
     Private Sub FlatButton1_Click(sender As Object, e As EventArgs) Handles FlatButton1.Click
         If Commandpipe.IsConnected Then
 
-            Dim bytesd() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("0")
-            Commandpipe.Write(bytesd, 0, bytesd.Length)
+            Dim bytes() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("0")
+            Commandpipe.Write(bytes, 0, bytes.Length)
         End If
 
     End Sub
@@ -391,8 +391,8 @@ nextelementGOTOFTPmakeiuidrelese:
         My.Settings.FTPlink = liest(3)
         If Commandpipe.IsConnected Then
 
-            Dim bytesd() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("0")
-            Commandpipe.Write(bytesd, 0, bytesd.Length)
+            Dim bytes() As Byte = System.Text.Encoding.GetEncoding("windows-1256").GetBytes("0")
+            Commandpipe.Write(bytes, 0, bytes.Length)
             If My.Settings.Passwort = "" Or My.Settings.FTPlink = "" Or My.Settings.benutzer = "" Or My.Settings.Pfad = "" Then
                 MsgBox("Du musst erst deine Verbindungsdaten angeben! Daten Fehlen oder sind unvollstandig!", MsgBoxStyle.Critical, "Daten Fehlerhaft")
                 Exit Sub
