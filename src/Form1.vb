@@ -58,7 +58,6 @@ Public Class Form1
     Sub Backgroundcheck()
 
         While (True)
-            Dim Versuche As Integer = 0
             Try
 
 
@@ -269,11 +268,8 @@ verbindeScreenread:
                     request.Credentials = New NetworkCredential(My.Settings.benutzer, My.Settings.Passwort)
                     request.Method = WebRequestMethods.Ftp.GetFileSize
                     request.UseBinary = True
-                    Dim responsed As FtpWebResponse = request.GetResponse
                     Dim Response As FtpWebResponse = request.GetResponse
-                    Response = request.GetResponse
-                    Dim liz As Long = Response.ContentLength
-                    Speicherplatz += liz
+                    Speicherplatz += Response.ContentLength
                     Response.Close()
 
 
