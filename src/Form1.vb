@@ -310,7 +310,7 @@ nextEntry:
 
     End Sub
 
-    Private Async Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Async Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
         If My.Settings.Passwort = "" Or My.Settings.FTPlink = "" Or My.Settings.benutzer = "" Or My.Settings.Pfad = "" Then
             MsgBox("Du musst erst deine Verbindungsdaten angeben! Daten Fehlen oder sind unvollstandig!", MsgBoxStyle.Critical, "Daten Fehlerhaft")
             Exit Sub
@@ -369,7 +369,7 @@ nextEntry:
     Private Sub TabPage1_Click(sender As Object, e As EventArgs) Handles TabPage1.Click
 
     End Sub
-    Private Async Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Async Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If TextBox1.Text = "" Or TextBox2.Text = "" Or TextBox3.Text = "" Or TextBox4.Text = "" Then
             MsgBox("Fülle bitte alle Felder richtig aus!", MsgBoxStyle.Exclamation, "Fehler")
             Exit Sub
