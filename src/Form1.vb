@@ -405,7 +405,7 @@ nextEntry:
         MsgBox("Daten wurden erfolgreich geupdatet!", MsgBoxStyle.Information, "Aktion erfolgreich")
     End Sub
 
-#Region "Checkfoctions"
+#Region "Checkfunctions"
     Public Function CheckIfFtpFileExists(ByVal fileUri As String) As Boolean
         Dim request As FtpWebRequest = CType(FtpWebRequest.Create(fileUri),  _
             FtpWebRequest)
