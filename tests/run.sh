@@ -27,7 +27,7 @@ for test in $(grep -h -A1 '<Fact>' "$ROOT"/tests/*.vb | grep -o 'Sub [A-Za-z]*' 
     mkdir -p "$WORK/$test/C:"
     ln -s '../C:\MyFTP_Cloud' "$WORK/$test/C:/MyFTP_Cloud"
     MYFTP_WORK=$WORK/$test MONO_IOMAP=all timeout 120 mono "$XUNIT" "$ROOT/tests/bin/Debug/net48/MyFTPCloud.Tests.dll" \
-        -method "*.$test" -nologo -noshadow > "$WORK/$test.log" 2>&1 || true
+        -method "*.$test" -nologo -noshadow -appdomains denied > "$WORK/$test.log" 2>&1 || true
     out=$(cat "$WORK/$test.log")
     pkill -f MyFTPCloud_Connection.exe || true
     echo "$out" | grep -v -E '^\s+at |^$' | grep -v -E '^\s*\[(ERROR|WARN)\]' || true
